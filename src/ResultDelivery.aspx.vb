@@ -6,6 +6,7 @@ Imports System.Web.UI.HtmlControls
 
 Partial Public Class LabResult_ResultDelivery
     Inherits System.Web.UI.Page
+    Implements System.Web.SessionState.IRequiresSessionState
     Dim objGenFun As New GenFunction
     Dim _LabRBLL As New LabResultBLL
     Dim _dt As DataTable
@@ -599,6 +600,7 @@ Partial Public Class LabResult_ResultDelivery
                     iCount = iCount + 1
                     Str = Str & "<li" & " data-Nscode=" & dr("PG_CODE") & "><a style='width:100% !important;box-sizing:border-box;height:30px;' href='#' " + Active + "><input type='checkbox' " + ChkVal + " id=chkProcedure" + iCount.ToString + " style='float: left;margin-right: 19px;top: 3px;'/>" & Trim(StrConv(Trim(dr("PGC_DESC")), VbStrConv.ProperCase)) & "</a></li>"
                 Next
+                hdnNSCode.Value = PcgrpCode
                 Str = Str & "</ul>"
                 Str = Str & "<div style='width:100%;box-sizing:border-box;text-align:center;background-color: #f1f1f1;'>"
                 Str = Str & "<input type='button' class='NewButton' id='btnNurseOk' value='OK' runat='server' style='width: 55px;margin-left: 0px !important;margin-top: 5px;margin-bottom: 5px;'/>"
