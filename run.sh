@@ -7,7 +7,7 @@ ROOT="$(cd "$(dirname "$0")" && pwd)"
 RUN="$ROOT/.run"
 WEB_PORT=18480 FCGI_PORT=18481 PG_PORT=18482
 PACKAGES="mono-fastcgi-server4 libmono-system-web4.0-cil libmono-system-web-extensions4.0-cil
-  libmono-system-data-datasetextensions4.0-cil libmono-system-data4.0-cil nginx-light postgresql libjs-jquery"
+  libmono-system-data-datasetextensions4.0-cil libmono-system-data4.0-cil nginx-light postgresql libjs-jquery curl"
 
 install_missing() {
     local missing=""
