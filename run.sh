@@ -32,6 +32,7 @@ start_all() {
     rm -rf "$RUN" && mkdir -p "$RUN/pg"
     [ "$(id -u)" = 0 ] && chown postgres "$RUN/pg"
     trap stop_all EXIT
+    trap "exit 130" INT TERM
     as_postgres "$PGBIN/initdb" -D "$RUN/pg" -A trust -U postgres >/dev/null
     as_postgres "$PGBIN/pg_ctl" -D "$RUN/pg" -l "$RUN/pg/server.log" -w \
         -o "-p $PG_PORT -c listen_addresses=127.0.0.1 -c unix_socket_directories=''" start >/dev/null
