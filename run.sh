@@ -5,6 +5,7 @@
 set -euo pipefail
 ROOT="$(cd "$(dirname "$0")" && pwd)"
 RUN="$ROOT/.run"
+PGDIR="${TMPDIR:-/tmp}/resultdelivery-pg"   # outside the checkout, so that the postgres user can reach it wherever that is
 WEB_PORT=18480 FCGI_PORT=18481 PG_PORT=18482
 PACKAGES="mono-fastcgi-server4 libmono-system-web4.0-cil libmono-system-web-extensions4.0-cil
   libmono-system-data-datasetextensions4.0-cil libmono-system-data4.0-cil nginx-light postgresql libjs-jquery curl"
@@ -23,18 +24,18 @@ psql_db() { psql -h 127.0.0.1 -p "$PG_PORT" -U postgres -q -v ON_ERROR_STOP=1 "$
 stop_all() {
     [ -f "$RUN/nginx.pid" ] && kill "$(cat "$RUN/nginx.pid")" 2>/dev/null || true
     [ -f "$RUN/fastcgi.pid" ] && kill "$(cat "$RUN/fastcgi.pid")" 2>/dev/null || true
-    [ -d "$RUN/pg" ] && as_postgres "$PGBIN/pg_ctl" -D "$RUN/pg" -m fast stop >/dev/null 2>&1 || true
+    [ -d "$PGDIR" ] && as_postgres "$PGBIN/pg_ctl" -D "$PGDIR" -m fast stop >/dev/null 2>&1 || true
 }
 
 start_all() {
     PGBIN="$(ls -d /usr/lib/postgresql/*/bin | sort -V | tail -1)"
     stop_all
-    rm -rf "$RUN" && mkdir -p "$RUN/pg"
-    [ "$(id -u)" = 0 ] && chown postgres "$RUN/pg"
+    rm -rf "$RUN" "$PGDIR" && mkdir -p "$RUN" "$PGDIR"
+    [ "$(id -u)" = 0 ] && chown postgres "$PGDIR"
     trap stop_all EXIT
     trap "exit 130" INT TERM
-    as_postgres "$PGBIN/initdb" -D "$RUN/pg" -A trust -U postgres >/dev/null
-    as_postgres "$PGBIN/pg_ctl" -D "$RUN/pg" -l "$RUN/pg/server.log" -w \
+    as_postgres "$PGBIN/initdb" -D "$PGDIR" -A trust -U postgres >/dev/null
+    as_postgres "$PGBIN/pg_ctl" -D "$PGDIR" -l "$PGDIR/server.log" -w \
         -o "-p $PG_PORT -c listen_addresses=127.0.0.1 -c unix_socket_directories=''" start >/dev/null
     psql_db -c "CREATE DATABASE labresult"
     psql_db -d labresult -f "$ROOT/src/App_Data/schema.sql"

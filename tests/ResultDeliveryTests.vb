@@ -135,6 +135,8 @@ Public Class ResultDeliveryTests
         page.SignIn(New Lab)
         page.Raise("btrefresh", "txtPatientNo", " 42 ")
         Assert.Matches("\$txtPatientNo""[^>]*value=""PT00000042""", page.Html)
+        page.Raise("btrefresh", "txtPatientNo", " pt00000007 ")
+        Assert.Matches("\$txtPatientNo""[^>]*value=""PT00000007""", page.Html)
     End Sub
 
     <Fact>
