@@ -51,25 +51,19 @@ start_all() {
 }
 
 case "${1:-}" in
-    test)
-        install_missing
-        dotnet build "$ROOT/src/App.vbproj" -nologo -v q
-        start_all
-        RD_URL="http://127.0.0.1:$WEB_PORT" RD_DB="Host=127.0.0.1;Port=$PG_PORT;Database=labresult;Username=postgres" \
-            dotnet test "$ROOT/tests/ResultDelivery.Tests.vbproj" -nologo
-        ;;
-    start)
-        install_missing
-        dotnet build "$ROOT/src/App.vbproj" -nologo -v q
-        start_all
-        psql_db -d labresult -f "$ROOT/stubs/sample.sql"
-        echo "Result Delivery is up. Sign in through the stand-in:"
-        echo "  http://127.0.0.1:$WEB_PORT/SignIn.axd?UserCode=U01&UserName=Lab%20User&HoCode=H01&OutletCode=OP1&Module=LAB"
-        echo "Ctrl-C stops it."
-        wait "$(cat "$RUN/fastcgi.pid")" || true
-        ;;
-    *)
-        echo "usage: ./run.sh test | start" >&2
-        exit 2
-        ;;
+    test | start) ;;
+    *) echo "usage: ./run.sh test | start" >&2; exit 2 ;;
 esac
+install_missing
+dotnet build "$ROOT/src/App.vbproj" -nologo -v q
+start_all
+if [ "$1" = test ]; then
+    RD_URL="http://127.0.0.1:$WEB_PORT" RD_DB="Host=127.0.0.1;Port=$PG_PORT;Database=labresult;Username=postgres" \
+        dotnet test "$ROOT/tests/ResultDelivery.Tests.vbproj" -nologo
+else
+    psql_db -d labresult -f "$ROOT/stubs/sample.sql"
+    echo "Result Delivery is up. Sign in through the stand-in:"
+    echo "  http://127.0.0.1:$WEB_PORT/SignIn.axd?UserCode=U01&UserName=Lab%20User&HoCode=H01&OutletCode=OP1&Module=LAB"
+    echo "Ctrl-C stops it."
+    wait "$(cat "$RUN/fastcgi.pid")" || true
+fi
