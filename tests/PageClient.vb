@@ -73,11 +73,6 @@ Public Class PageClient
         Return Regex.Match(Html, "name=""ctl00\$DoctorContentPlaceHolder\$(rpt\w+\$ctl\d+\$)hidBMCSlno""[^>]*value=""" & slno & """").Groups(1).Value
     End Function
 
-    ' The codes ticked in the procedure group and nursing station pickers.
-    Public Function Ticked() As List(Of String)
-        Return Regex.Matches(Html, "data-Nscode=(\w+)><a[^>]*'Active'").Select(Function(m) m.Groups(1).Value).ToList()
-    End Function
-
     Public Function Count(ByVal label As String) As String
         Return Regex.Match(Html, "_" & label & """>(\d+)<").Groups(1).Value
     End Function

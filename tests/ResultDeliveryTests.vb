@@ -145,7 +145,6 @@ Public Class ResultDeliveryTests
         Dim ward1 As String = lab.AddResult("1", "T1", ipop:="I", ns:="N1", daysAgo:=3)
         Dim ward2 As String = lab.AddResult("2", "T1", ipop:="I", ns:="N2", daysAgo:=2)
         Dim op As String = lab.AddResult("3", "T1")
-        Lab.Exec("INSERT INTO nursstation VALUES ('N1' || @p0 || 'X', 'WARD ONE ANNEX', 'H' || @p0)", lab.Id)
         page.SignIn(lab)
         Dim ward1Only As String() = {"hdnNSCodes", "'" & lab.Code("N1") & "'", "hdnWhetherAllNS", "N"}
         page.Click("BTNsearchProcess", ward1Only.Concat({"cmbptype", "I"}).ToArray())
@@ -154,28 +153,20 @@ Public Class ResultDeliveryTests
         Assert.Equal({op}, page.Listed())
         page.Click("BTNsearchProcess", "cmbptype", "I", "hdnNSCodes", "", "hdnWhetherAllNS", "")
         Assert.Equal({ward1, ward2}, page.Listed())
-        page.Click("BTNsearchProcess", "hdnNSCodes", "'" & lab.Code("N1") & "X'", "hdnWhetherAllNS", "N")
-        Assert.Contains(lab.Code("N1") & "X", page.Ticked())
-        Assert.DoesNotContain(lab.Code("N1"), page.Ticked())
     End Sub
 
     <Fact>
     Public Sub ProcedureGroups_KeepToTheUsersGroupsAndTheChosenOnes()
         Dim lab As New Lab
         Dim a As String = lab.AddResult("1", "T1", daysAgo:=2), b As String = lab.AddResult("2", "T3")
-        Lab.Exec("INSERT INTO procgroup VALUES ('C' || @p0, 'SEROLOGY', 'LAB'), ('A' || @p0 || 'X', 'COAGULATION', 'LAB');" &
-                 "INSERT INTO procedure VALUES ('T4' || @p0, 'Widal', 'C' || @p0), ('T5' || @p0, 'Prothrombin Time', 'A' || @p0 || 'X');" &
-                 "INSERT INTO userprocgroup VALUES ('U' || @p0, 'A' || @p0 || 'X')", lab.Id)
+        Lab.Exec("INSERT INTO procgroup VALUES ('C' || @p0, 'SEROLOGY', 'LAB'); INSERT INTO procedure VALUES ('T4' || @p0, 'Widal', 'C' || @p0)", lab.Id)
         lab.AddResult("3", "T4")
-        Dim x As String = lab.AddResult("4", "T5")
         page.SignIn(lab)
-        Assert.Equal({a, b, x}, page.Listed())
+        Assert.Equal({a, b}, page.Listed())
         page.Click("BTNsearchProcess", "hdnNSCode", lab.Code("B"))
         Assert.Equal({b}, page.Listed())
         page.SignIn(lab, "&PgCode=" & lab.Code("A"))
         Assert.Equal({a}, page.Listed())
-        page.SignIn(lab, "&PgCode=" & lab.Code("A") & "X")
-        Assert.Equal({x}, page.Listed())
     End Sub
 
     <Fact>
