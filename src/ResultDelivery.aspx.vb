@@ -583,7 +583,7 @@ Partial Public Class LabResult_ResultDelivery
                 For Each dr As DataRow In dt.Select("", "PGC_DESC")
                     If hdnNSCode.Value <> "" Then
 
-                        If hdnNSCode.Value.Split(","c).Select(Function(c) c.Trim(" "c, "'"c)).Contains(dr("PG_CODE").ToString) Then
+                        If LabResultBLL.SplitCodes(hdnNSCode.Value).Contains(dr("PG_CODE").ToString) Then
                             Active = " class='Active' "
                             ChkVal = " checked='checked' "
                             PcgrpCode = PcgrpCode & dr("PG_CODE") & ","
@@ -638,7 +638,7 @@ Partial Public Class LabResult_ResultDelivery
             For Each dr As DataRow In dt.Select("", "NSC_DESC")
                 If hdnNSCodes.Value <> "" Then
 
-                    If hdnNSCodes.Value.Split(","c).Select(Function(c) c.Trim(" "c, "'"c)).Contains(dr("NS_CODE").ToString) Then
+                    If LabResultBLL.SplitCodes(hdnNSCodes.Value).Contains(dr("NS_CODE").ToString) Then
                         Active = " class='Active' "
                         ChkVal = " checked='checked' "
                     Else

@@ -93,7 +93,7 @@ Namespace Cylaza.Mediware.CAS.Core
                                             subProcedure, filter, delivered, groupWiseView, serviceNo, sampleNo, workListNo)
         End Function
 
-        Private Shared Function SplitCodes(ByVal codes As String) As String()
+        Public Shared Function SplitCodes(ByVal codes As String) As String()
             Return If(codes, "").Split(","c).Select(Function(c) c.Trim(" "c, "'"c)).Where(Function(c) c <> "").ToArray()
         End Function
 
